@@ -23,6 +23,7 @@ Partial Public Class Canvas
     Private WithEvents message_build As message_build
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        MyBase.WndProc(m)
     End Sub
 
     Private Sub ApplyTitleText(ByVal title As String)

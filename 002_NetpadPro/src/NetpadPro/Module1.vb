@@ -434,6 +434,10 @@ Public Module Module1
     Public linkpen As Pen
     Public dgram_text1 As String 'Contains line 1 of drawing....
     Public dgram_text2 As String 'Used for new drawing dialog, contains default audience / description
+    Public called_from As String 'Name of the dialog that last closed through its OK button, e.g. "f1prefs".
+    Public display_flag As Integer 'CheckState of the display option box: 0 unchecked, 1 checked, 2 indeterminate.
+    Public Prefs_Changed As String 'Set to "True" when a preference is edited.
+    Public main As Object 'The program's main window (Canvas), reached late-bound by PreferencesForm.
 
     ''' <summary>
     ''' Unlike the rest of the module, these four fields are Private, so only code inside Module1
@@ -847,6 +851,10 @@ Public Module Module1
         Dim grid_lines_color As Integer
         Dim float_text_forecolor As Integer
         Dim float_text_backcolor As Integer
+        Dim dgram_page_area_ratio As Single
+        Dim dgram_background_backdropbmp As Bitmap
+        Dim dgram_background_backdrop As String
+        Dim dgram_background_display_mode As ImageLayout
     End Structure
 
     ''' <summary>
