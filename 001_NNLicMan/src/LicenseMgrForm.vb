@@ -251,7 +251,7 @@ Public Class LicenseMgrForm
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             yy = OpenFileDialog1.FileName
-            myextension = Strings.Right(yy, Len(yy) - InStrRev(yy, "\"))
+            myextension = Path.GetFileName(yy)
             ' The name is cut at its first ".", so "C:\x\abc.def.nnl" becomes "abc.license".
             mynewfilename = Strings.Left(myextension, InStr(myextension, ".") - 1) & ".license"
             yy = AppDomain.CurrentDomain.BaseDirectory & mynewfilename
