@@ -172,7 +172,10 @@ Partial Public Class Canvas
     Private Sub ApplyOffset(ByVal dx As Integer, ByVal dy As Integer, ByVal redraw As Boolean)
     End Sub
 
-    Private Sub HandleMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
+        Using preferences As New Preferences.PreferencesForm
+            preferences.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub HandleToolStripItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
@@ -278,7 +281,18 @@ Partial Public Class Canvas
     Private Sub HandleTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DiagramPropertiesMenuItem.Click, LicenseManagerMenuItem.Click, ExitMenuItem.Click
+        If sender Is DiagramPropertiesMenuItem Then
+            Using properties As New dgram_properties
+                properties.ShowDialog(Me)
+            End Using
+        ElseIf sender Is LicenseManagerMenuItem Then
+            ' The License Manager ends its own process and installs into its own folder, so it runs
+            ' as its own program from this program's folder.
+            Shell(Chr(34) & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NNLicMan.exe") & Chr(34), AppWinStyle.NormalFocus)
+        ElseIf exit_nicely() Then
+            Me.Close()
+        End If
     End Sub
 
     Public Sub file_new()
@@ -372,7 +386,8 @@ Partial Public Class Canvas
     Private Sub HandleStyleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        My.Forms.DebugForm.Show()
     End Sub
 
     Private Sub HandleAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -6,6 +6,61 @@ Partial Public Class Canvas
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DiagramPropertiesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LicenseManagerMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.OptionsMenuItem, Me.HelpMenuItem})
+        Me.MenuStrip1.Name = "MenuStrip1"
+        '
+        'FileMenuItem
+        '
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DiagramPropertiesMenuItem, Me.LicenseManagerMenuItem, Me.ExitMenuItem})
+        Me.FileMenuItem.Name = "FileMenuItem"
+        Me.FileMenuItem.Text = "File"
+        Me.DiagramPropertiesMenuItem.Name = "DiagramPropertiesMenuItem"
+        Me.DiagramPropertiesMenuItem.Text = "Diagram Properties"
+        Me.LicenseManagerMenuItem.Name = "LicenseManagerMenuItem"
+        Me.LicenseManagerMenuItem.Text = "License Manager"
+        Me.ExitMenuItem.Name = "ExitMenuItem"
+        Me.ExitMenuItem.Text = "Exit"
+        '
+        'OptionsMenuItem
+        '
+        Me.OptionsMenuItem.Name = "OptionsMenuItem"
+        Me.OptionsMenuItem.Text = "Options"
+        '
+        'HelpMenuItem
+        '
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1})
+        Me.HelpMenuItem.Name = "HelpMenuItem"
+        Me.HelpMenuItem.Text = "Help"
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "Debug Log"
+        '
+        'Canvas
+        '
+        Me.ClientSize = New System.Drawing.Size(640, 480)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "Canvas"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+
     ''' <summary>
     ''' WithEvents lets Handles clauses attach to whichever instance the field holds. Assigning a
     ''' new control moves those handlers to it and assigning Nothing detaches them, so a control

@@ -53,6 +53,7 @@ Partial Class DebugForm
         Me.ClientSize = New System.Drawing.Size(434, 226)
         Me.Controls.Add(Me.list)
         Me.Controls.Add(Me.clear_btn)
+        Me.KeyPreview = True
         Me.Name = "DebugForm"
         Me.Text = "Debug Log"
         Me.ResumeLayout(False)

@@ -69,7 +69,7 @@ Partial Public Class dgram_properties
 
     End Sub
 
-    Private Sub textbox_keypress(ByVal a As Object, ByVal b As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub textbox_keypress(ByVal a As Object, ByVal b As System.Windows.Forms.KeyPressEventArgs) Handles backdrop_txt.KeyPress
 
         ' Shared by several text boxes; only backdrop_txt, and only while enabled, loads an image.
         If backdrop_txt.Enabled And backdrop_txt Is CType(a, TextBox) Then
@@ -129,7 +129,7 @@ Partial Public Class dgram_properties
     ''' Puts the stored page ratio back into ratio_txt when the typed ratio is outside 0.2 to 5;
     ''' does nothing while ratio_txt is disabled.
     ''' </summary>
-    Public Sub validate_width_and_height()
+    Public Sub validate_width_and_height() Handles ratio_txt.Leave
 
         Dim d As Single
 
@@ -139,7 +139,7 @@ Partial Public Class dgram_properties
             Single.TryParse(ratio_txt.Text, d)
 
             ' Both bounds are exclusive: 0.2 and 5 are reset too, while 0.25 or 4.9 are kept.
-            If (d > 0.2 And d < 5) = False Then
+            If (d > 0.2F And d < 5) = False Then
 
                 ratio_txt.Text = PS.dgram_page_area_ratio.ToString
 

@@ -89,6 +89,37 @@ Partial Class PreferencesForm
         Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.SuspendLayout()
+        '
+        'Language_Combo
+        '
+        Me.Language_Combo.Items.AddRange(New Object() {"English (United Kingdom)"})
+        Me.Language_Combo.Location = New System.Drawing.Point(12, 12)
+        Me.Language_Combo.Name = "Language_Combo"
+        Me.Language_Combo.Size = New System.Drawing.Size(200, 21)
+        Me.Language_Combo.Text = "English (United Kingdom)"
+        '
+        'OK_btn
+        '
+        Me.OK_btn.Location = New System.Drawing.Point(56, 48)
+        Me.OK_btn.Name = "OK_btn"
+        Me.OK_btn.Size = New System.Drawing.Size(75, 23)
+        Me.OK_btn.Text = "OK"
+        '
+        'Cancel_btn
+        '
+        Me.Cancel_btn.Location = New System.Drawing.Point(137, 48)
+        Me.Cancel_btn.Name = "Cancel_btn"
+        Me.Cancel_btn.Size = New System.Drawing.Size(75, 23)
+        Me.Cancel_btn.Text = "Cancel"
+        '
+        'PreferencesForm
+        '
+        Me.ClientSize = New System.Drawing.Size(224, 83)
+        Me.Controls.Add(Me.Language_Combo)
+        Me.Controls.Add(Me.OK_btn)
+        Me.Controls.Add(Me.Cancel_btn)
+        Me.Name = "PreferencesForm"
+        Me.Text = "Preferences"
         Me.ResumeLayout(False)
     End Sub
 

@@ -35,7 +35,7 @@ Partial Friend Class PreferencesForm
 
     End Sub
 
-    Private Sub Cancel_btn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Cancel_btn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Cancel_btn.Click
 
         Me.Close()
         ' The form is closed before the check. CurrentSelection is late-bound and must convert to
@@ -94,9 +94,9 @@ LeaveFast:
 
     End Sub
 
-    Private Sub OK_btn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OK_btn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OK_btn.Click
 
-        Dim language As Object
+        Dim language As Object = Language_Combo.Text
         Dim oldlanguage As Object
         Dim PrefHelpFilePath As Object
         Dim value As String
