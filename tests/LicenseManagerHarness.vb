@@ -32,12 +32,13 @@ Public Module LicenseManagerHarness
     End Function
 
     ''' <summary>
-    ''' Starts the License Manager from folder with the given command line and waits for it to end. A
-    ''' program ended with End may report a crash in a form's finalizer while Mono shuts down, so the
-    ''' exit code tells nothing then. Each dialog takes the next
-    ''' answer: a button's text for a message box, a path for a file dialog.
+    ''' Starts the License Manager from folder with the given command line and waits for it to end.
+    ''' Each dialog takes the next answer: a button's text for a message box, a path for a file dialog.
+    ''' A program ended with End may report a crash in a form's finalizer while Mono shuts down, so the
+    ''' exit code tells nothing then.
     ''' </summary>
     Public Function Run(ByVal folder As String, ByVal arguments As String, ByVal answers As String(), Optional ByVal body As String = Nothing) As ChildRun
+        Dim result As New ChildRun With {.Folder = folder}
         Dim shellopen = Path.Combine(RepositoryRoot, "stubs", "shellopen")
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(folder, "Tests.exe") & """ " & arguments)
         start.UseShellExecute = False
@@ -49,7 +50,7 @@ Public Module LicenseManagerHarness
         start.EnvironmentVariables("MONO_ENV_OPTIONS") = "--profile=shellopen"
         start.EnvironmentVariables("LD_LIBRARY_PATH") = shellopen
         start.EnvironmentVariables("PATH") = shellopen & ":" & Environment.GetEnvironmentVariable("PATH")
-        start.EnvironmentVariables("OPENED_LOG") = Path.Combine(folder, "opened.log")
+        start.EnvironmentVariables("OPENED_LOG") = result.OpenedLog
         Using child = Process.Start(start)
             Dim errors = child.StandardError.ReadToEndAsync()
             Dim output = child.StandardOutput.ReadToEndAsync()
@@ -57,13 +58,15 @@ Public Module LicenseManagerHarness
                 child.Kill()
                 Throw New TimeoutException("The License Manager did not end: " & output.Result)
             End If
-            Return New ChildRun With {.ExitCode = child.ExitCode, .Output = output.Result & errors.Result, .Folder = folder}
+            result.ExitCode = child.ExitCode
+            result.Output = output.Result & errors.Result
+            Return result
         End Using
     End Function
 
     ''' <summary>Runs a test body inside the License Manager and fails when the body fails.</summary>
-    Public Function RunBody(ByVal body As String, ParamArray answers As String()) As ChildRun
-        Dim result = Run(NewProgramFolder(), "", answers, body)
+    Public Function RunBody(ByVal body As String) As ChildRun
+        Dim result = Run(NewProgramFolder(), "", {}, body)
         Assert.True(result.Output.Contains("BODY RETURNED"), result.Output)
         Assert.Equal(0, result.ExitCode)
         Return result
