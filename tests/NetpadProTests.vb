@@ -76,16 +76,20 @@ Public Class NetpadProTests
     End Function
 
     <Fact>
-    Public Sub DiagramPropertiesResetsARatioOutOfBoundsWhenLeft()
-        Dim shown As String = Nothing
+    Public Sub DiagramPropertiesShowsWidthAndRatioAndResetsARatioOutOfBoundsWhenLeft()
+        Dim shown As String = Nothing, fits As Boolean
         Using window = OpenCanvas(), answerer As New DialogAnswerer({})
             answerer.When(Of dgram_properties)(
                 Sub(properties)
+                    Dim details = properties.Details
+                    fits = details.Controls.Cast(Of Control)().All(Function(control) details.ClientRectangle.Contains(control.Bounds)) AndAlso
+                        properties.ClientRectangle.Contains(details.Bounds) AndAlso details.Bottom < properties.okBtn.Top
                     shown = LeaveRatio(properties, "7")
                     properties.Close()
                 End Sub)
             window.DiagramPropertiesMenuItem.PerformClick()
         End Using
+        Assert.True(fits)
         Assert.Equal("0", shown)
     End Sub
 
@@ -118,6 +122,7 @@ Public Class NetpadProTests
         Using window = OpenCanvas()
             window.ToolStripMenuItem1.PerformClick()
             Dim log = Application.OpenForms.OfType(Of DebugForm)().Single()
+            Assert.Same(log.clear_btn, log.GetChildAtPoint(log.clear_btn.Location + New Size(1, 1)))
             log.list.Items.AddRange({"first", "second"})
             log.clear_btn.PerformClick()
             Assert.Empty(log.list.Items)

@@ -620,12 +620,12 @@ Partial Public Class Canvas
     ''' Returns the active window only if that window belongs to this thread's message queue. When
     ''' another application is active the result is zero, unlike GetForegroundWindow below.
     ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As Long
+    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
     ''' <summary>
     ''' Reports the foreground window of the whole desktop, which may belong to another process. It
     ''' can be zero while activation is changing.
     ''' </summary>
-    Private Declare Function GetForegroundWindow Lib "user32" () As Long
+    Private Declare Function GetForegroundWindow Lib "user32" () As IntPtr
     ''' <summary>
     ''' hdc must be a live device context. One taken from Graphics.GetHdc has to be handed back with
     ''' ReleaseHdc, and that Graphics cannot draw in between. nIndex picks the capability and the

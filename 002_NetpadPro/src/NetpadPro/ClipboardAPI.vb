@@ -25,6 +25,6 @@ Public Class ClipboardAPI
 
     Declare Function GetEnhMetaFileBits Lib "gdi32.dll" _
         (ByVal hemf As Int32, ByVal cbBuffer As Int32, _
-        ByVal lpbBuffer() As Byte) As Int16
+        ByVal lpbBuffer() As Byte) As Int32
 End Class
 End Namespace

@@ -28,7 +28,8 @@ Partial Class DebugForm
         '
         'list
         '
-        Me.list.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.list.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.list.HorizontalScrollbar = True
         Me.list.Location = New System.Drawing.Point(0, 0)
         Me.list.Name = "list"

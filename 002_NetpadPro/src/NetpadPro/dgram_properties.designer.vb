@@ -192,7 +192,7 @@ Partial Class dgram_properties
         '
         'okBtn
         '
-        Me.okBtn.Location = New System.Drawing.Point(584, 424)
+        Me.okBtn.Location = New System.Drawing.Point(584, 464)
         Me.okBtn.Name = "okBtn"
         Me.okBtn.Size = New System.Drawing.Size(72, 24)
         Me.okBtn.TabIndex = 13
@@ -200,7 +200,7 @@ Partial Class dgram_properties
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(496, 424)
+        Me.Button5.Location = New System.Drawing.Point(496, 464)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(72, 24)
         Me.Button5.TabIndex = 11
@@ -209,7 +209,7 @@ Partial Class dgram_properties
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(352, 424)
+        Me.Button6.Location = New System.Drawing.Point(352, 464)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(72, 24)
         Me.Button6.TabIndex = 12
@@ -311,7 +311,7 @@ Partial Class dgram_properties
         '
         'cancelbtn
         '
-        Me.cancelbtn.Location = New System.Drawing.Point(400, 424)
+        Me.cancelbtn.Location = New System.Drawing.Point(400, 464)
         Me.cancelbtn.Name = "cancelbtn"
         Me.cancelbtn.Size = New System.Drawing.Size(72, 24)
         Me.cancelbtn.TabIndex = 14
@@ -320,7 +320,7 @@ Partial Class dgram_properties
         'helpbutton
         '
         Me.helpbutton.Enabled = False
-        Me.helpbutton.Location = New System.Drawing.Point(304, 424)
+        Me.helpbutton.Location = New System.Drawing.Point(304, 464)
         Me.helpbutton.Name = "helpbutton"
         Me.helpbutton.Size = New System.Drawing.Size(32, 20)
         Me.helpbutton.TabIndex = 17
@@ -372,7 +372,7 @@ Partial Class dgram_properties
         Me.Details.Controls.Add(Me.ratio_txt)
         Me.Details.Location = New System.Drawing.Point(256, 128)
         Me.Details.Name = "Details"
-        Me.Details.Size = New System.Drawing.Size(656, 288)
+        Me.Details.Size = New System.Drawing.Size(656, 328)
         Me.Details.TabIndex = 38
         Me.Details.TabStop = False
         Me.Details.Text = " details :"
@@ -460,7 +460,7 @@ Partial Class dgram_properties
         'lock_btn1
         '
         Me.lock_btn1.Font = New System.Drawing.Font("Verdana", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lock_btn1.Location = New System.Drawing.Point(88, 424)
+        Me.lock_btn1.Location = New System.Drawing.Point(88, 464)
         Me.lock_btn1.Name = "lock_btn1"
         Me.lock_btn1.Size = New System.Drawing.Size(208, 24)
         Me.lock_btn1.TabIndex = 39
@@ -469,7 +469,7 @@ Partial Class dgram_properties
         'dgram_properties
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(922, 451)
+        Me.ClientSize = New System.Drawing.Size(922, 491)
         Me.Controls.Add(Me.lock_btn1)
         Me.Controls.Add(Me.okBtn)
         Me.Controls.Add(Me.cancelbtn)

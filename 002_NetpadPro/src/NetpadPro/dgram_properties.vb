@@ -80,6 +80,8 @@ Partial Public Class dgram_properties
                     ' Nothing is loaded until a backdrop position is chosen.
                     If backdrop_combo.SelectedIndex <> -1 Then
 
+                        ' The bitmaps of an earlier Enter are released once the new ones are shown.
+                        Dim old_bitmaps() As Bitmap = {PS.dgram_background_backdropbmp, dp_bitmap}
                         ' want to cache this as part of page styles
                         PS.dgram_background_backdropbmp = New Bitmap(backdrop_txt.Text)
                         ' The path is stored only after the bitmap constructor succeeds, so a bad
@@ -97,6 +99,9 @@ Partial Public Class dgram_properties
                         PictureBox1.BackgroundImage = dp_bitmap
 
                         PictureBox1.BackgroundImageLayout = PS.dgram_background_display_mode
+                        For Each old_bitmap In old_bitmaps
+                            If old_bitmap IsNot Nothing Then old_bitmap.Dispose()
+                        Next
 
                         dp_pic_box.Refresh()
 
