@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Answers dialogs while a test waits in their modal loops, as a user would. A message box gets the
 ''' button named by the next answer (OK when none is left); a file dialog gets the next answer typed

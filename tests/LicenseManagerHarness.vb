@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' Runs the License Manager as its own program in a child process: its jobs end the process with End,
 ''' and Command() must hold only the program's own arguments. The child is this test assembly, whose

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports NNLicMan
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -1,6 +1,3 @@
-Imports System.Drawing.Imaging
-Imports NetpadPro
-
 ''' <summary>The main program's jobs: Canvas, its menu and the dialogs it opens.</summary>
 Public Class NetpadProTests
     ''' <summary>Types a character into a control as the message loop hands it on (WM_CHAR).</summary>

@@ -1,8 +1,6 @@
 ' Stand-in for the control arrays of the VB6 compatibility library (Microsoft.VisualBasic.Compatibility.VB6),
 ' which is not to be had here. Only what the program calls: construction, and the default indexer
 ' that looks a control up by its index.
-Imports System.Collections.ObjectModel
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
     Public Class CheckBoxArray

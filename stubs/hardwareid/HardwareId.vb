@@ -1,11 +1,6 @@
 ' Stand-in for hardwareid.exe, the outside tool that reads this machine's hardware. Run with -q, it
 ' writes into its own folder a hardwareid.txt whose first line is a 24-character ID computed from
 ' this machine: its name, processor count and network adapters' physical addresses.
-Imports System.IO
-Imports System.Linq
-Imports System.Net.NetworkInformation
-Imports System.Security.Cryptography
-Imports System.Text
 
 Module HardwareId
     Sub Main()
