@@ -117,7 +117,7 @@ Public Class NetpadProTests
     <Fact>
     Public Sub DebugLogClearsItsListAndClosesOnEscape()
         Using window = OpenCanvas()
-            window.ToolStripMenuItem1.PerformClick()
+            window.DebugLogMenuItem.PerformClick()
             Dim log = Application.OpenForms.OfType(Of DebugForm)().Single()
             Assert.Same(log.clear_btn, log.GetChildAtPoint(log.clear_btn.Location + New Size(1, 1)))
             log.list.Items.AddRange({"first", "second"})

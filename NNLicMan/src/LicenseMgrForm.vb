@@ -285,7 +285,7 @@ Public Class LicenseMgrForm
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_lbl.LinkClicked
+    Private Sub Link_lbl_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_lbl.LinkClicked
         Dim myurl As String
         myurl = "http://www.vendor.example/Pro1.1/" & country_shortcode & "/purchase.html#MultipleLicenses"
         System.Diagnostics.Process.Start(myurl)
@@ -385,7 +385,7 @@ err39:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copy_btn.Click
+    Private Sub copy_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copy_btn.Click
         Dim copytoclip, hid, email, org, options As String
         Dim myqty As Integer
 
@@ -426,7 +426,7 @@ err39:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click
+    Private Sub Save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click
 
         Dim hid, email, file_path, org, options As String
         Dim yesnocancel As MsgBoxResult
@@ -596,7 +596,7 @@ err69:
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_open_folder.Click
+    Private Sub menu_open_folder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_open_folder.Click
 
         System.Diagnostics.Process.Start(AppDomain.CurrentDomain.BaseDirectory)
 

@@ -9,7 +9,7 @@ Partial Public Class Canvas
     Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebugLogMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' Declared WithEvents so any handler bound with a Handles clause on this field follows
     ''' whichever PrintDocument is assigned to it. Assigning a new instance unhooks the old one, and
@@ -386,7 +386,7 @@ Partial Public Class Canvas
     Private Sub HandleStyleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub HandleHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DebugLogMenuItem.Click
         My.Forms.DebugForm.Show()
     End Sub
 

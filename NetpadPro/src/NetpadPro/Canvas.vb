@@ -15,7 +15,7 @@ Partial Public Class Canvas
         Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.DebugLogMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -43,11 +43,11 @@ Partial Public Class Canvas
         '
         'HelpMenuItem
         '
-        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1})
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DebugLogMenuItem})
         Me.HelpMenuItem.Name = "HelpMenuItem"
         Me.HelpMenuItem.Text = "Help"
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "Debug Log"
+        Me.DebugLogMenuItem.Name = "DebugLogMenuItem"
+        Me.DebugLogMenuItem.Text = "Debug Log"
         '
         'Canvas
         '

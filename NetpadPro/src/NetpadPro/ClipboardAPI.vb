@@ -13,7 +13,7 @@ Public Class ClipboardAPI
         (ByVal hWnd As IntPtr) As Boolean
     Declare Function EmptyClipboard Lib "user32.dll" () As Boolean
     Declare Function SetClipboardData Lib "user32.dll" _
-        (ByVal uFormat As Int32, ByVal ByValhWnd As IntPtr) As IntPtr
+        (ByVal uFormat As Int32, ByVal hMem As IntPtr) As IntPtr
     Declare Function CloseClipboard Lib "user32.dll" () As Boolean
     ''' <summary>
     ''' The clipboard keeps ownership of the returned handle.

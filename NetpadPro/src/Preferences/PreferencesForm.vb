@@ -138,7 +138,7 @@ flush:
     ''' <summary>
     ''' This runs the OK handler, which saves the language setting and closes the form.
     ''' </summary>
-    Public Sub ReloadSettings()
+    Public Sub SaveSettings()
 
         OK_btn_Click(OK_btn, New System.EventArgs())
 
@@ -148,7 +148,7 @@ flush:
     ''' <summary>
     ''' This runs the Cancel handler, which closes the form and may restore the previous units.
     ''' </summary>
-    Public Sub SaveSettings()
+    Public Sub ReloadSettings()
 
         Cancel_btn_Click(Cancel_btn, New System.EventArgs())
 
