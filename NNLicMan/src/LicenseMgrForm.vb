@@ -35,7 +35,7 @@ Public Class LicenseMgrForm
             mycommand = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "hardwareid.exe" & Chr(34) & " -q"
             ' Shell waits up to 10 seconds for the tool. The hardwareid.txt read below expects the
             ' run to have finished, but on timeout loading simply carries on.
-            idx = Shell(mycommand, AppWinStyle.MinimizedNoFocus, True, 10000)
+            Shell(mycommand, AppWinStyle.MinimizedNoFocus, True, 10000)
             Application.DoEvents()
         Catch ex As Exception
             MsgBox("Shell " & mycommand & " :Failed")
@@ -429,7 +429,6 @@ err39:
     Private Sub Save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click
 
         Dim hid, email, file_path, org, options As String
-        Dim yesnocancel As MsgBoxResult
 
         On Error GoTo err42
 
@@ -471,7 +470,7 @@ err39:
                 output.WriteLine(loadresstring(5) & " " & hardware_id_txt.Text)
                 output.WriteLine(loadresstring(6) & " " & options)
                 output.Close()
-                yesnocancel = MsgBox(loadresstring(35))
+                MsgBox(loadresstring(35))
             End If
 
 

@@ -331,7 +331,7 @@ Partial Class dgram_properties
         '
         'ColorDialog1
         '
-        Me.ColorDialog1.CustomColors = New Integer() {CInt(CInt(CInt(CInt(0)))), CInt(CInt(CInt(CInt(16777215)))), CInt(CInt(CInt(CInt(0)))), CInt(CInt(CInt(CInt(8388608)))), CInt(CInt(CInt(CInt(14342874)))), CInt(CInt(CInt(CInt(12573131)))), CInt(CInt(CInt(CInt(11581150)))), CInt(CInt(CInt(CInt(0)))), CInt(CInt(CInt(CInt(8421616))))}
+        Me.ColorDialog1.CustomColors = New Integer() {0, 16777215, 0, 8388608, 14342874, 12573131, 11581150, 0, 8421616}
         '
         'colours_grpbox
         '

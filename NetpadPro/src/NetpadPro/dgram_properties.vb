@@ -72,7 +72,7 @@ Partial Public Class dgram_properties
     Private Sub textbox_keypress(ByVal a As Object, ByVal b As System.Windows.Forms.KeyPressEventArgs) Handles backdrop_txt.KeyPress
 
         ' Shared by several text boxes; only backdrop_txt, and only while enabled, loads an image.
-        If backdrop_txt.Enabled And backdrop_txt Is CType(a, TextBox) Then
+        If backdrop_txt.Enabled And backdrop_txt Is a Then
 
             If b.KeyChar = ChrW(Keys.Enter) Then
 

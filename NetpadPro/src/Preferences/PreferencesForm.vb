@@ -47,8 +47,6 @@ Partial Friend Class PreferencesForm
     End Sub
 
     Private Sub f1prefs_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim Cancel_ As Short
-        Dim keycode As Short
         ' This Static flag keeps its value between calls, so an activation that arrives while one
         ' is still running exits at once.
         Static Initializing As Object
@@ -79,8 +77,6 @@ LeaveFast:
 
     Private Sub f1prefs_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 
-        Dim iRet As Int32
-        Dim index As Integer
         ' This Static guard is set and cleared within the same call, so it only blocks a Load that
         ' starts while this one is running.
         Static Initializing As Boolean
@@ -97,14 +93,6 @@ LeaveFast:
     Private Sub OK_btn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OK_btn.Click
 
         Dim language As Object = Language_Combo.Text
-        Dim oldlanguage As Object
-        Dim PrefHelpFilePath As Object
-        Dim value As String
-        Dim msg As Object
-        Dim reply As Object
-        Dim Style As New Object
-        Dim response As Object
-        Dim langstr As Object
 
 
         ' SaveSetting writes under the current user's VB and VBA Program Settings key, in app
@@ -113,8 +101,6 @@ LeaveFast:
 
         ' Records this dialog as the caller in the shared called_from value.
         called_from = "f1prefs"
-
-        value = ActiveContext
 
         Me.Close()
         Exit Sub
@@ -163,8 +149,6 @@ flush:
     End Sub
 
     Private Sub proxy_ports_lst_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim I As Object
-        Dim val As Object
 
     End Sub
 
@@ -176,9 +160,6 @@ flush:
     End Sub
 
     Public Sub LoadToolsets()
-        Dim response As Object
-        Dim xe As Object
-        Dim InputFilename As String
 
 
     End Sub
@@ -218,12 +199,6 @@ flush:
 
     Private Sub menu_lang_combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 
-        Dim oldlanguage As Object
-        Dim iRet As Int32
-        Dim hK As Object
-        Dim subKey As String
-        Dim key As Object
-        Dim output_ As String
 
     End Sub
 
@@ -235,8 +210,6 @@ flush:
     End Sub
 
     Private Sub f1prefs_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
-        ' This is a copy of the flag, and assigning it does not change eventArgs.Cancel.
-        Dim Cancel As Boolean = eventArgs.Cancel
 
     End Sub
 
