@@ -39,7 +39,7 @@ Public Class NetpadProTests
                 Sub(properties)
                     properties.backdrop_combo.SelectedIndex = 1
                     properties.backdrop_txt.Text = image
-                    TypeInto(properties.backdrop_txt, ChrW(13))
+                    TypeInto(properties.backdrop_txt, ChrW(Keys.Enter))
                     preview = properties.PictureBox1.BackgroundImage
                     properties.Close()
                 End Sub)
@@ -53,12 +53,12 @@ Public Class NetpadProTests
         Using properties As New dgram_properties, answerer As New DialogAnswerer({})
             properties.Show()
             properties.backdrop_txt.Text = NewImageFile()
-            TypeInto(properties.backdrop_txt, ChrW(13))
+            TypeInto(properties.backdrop_txt, ChrW(Keys.Enter))
             Assert.Null(properties.PictureBox1.BackgroundImage)
 
             properties.backdrop_combo.SelectedIndex = 2
             properties.backdrop_txt.Text = Path.Combine(RepositoryRoot, "README.md")
-            TypeInto(properties.backdrop_txt, ChrW(13))
+            TypeInto(properties.backdrop_txt, ChrW(Keys.Enter))
             Assert.Equal({"MESSAGE background: failed to load image"}, answerer.Messages)
             Assert.Null(properties.PictureBox1.BackgroundImage)
         End Using
@@ -123,7 +123,7 @@ Public Class NetpadProTests
             log.list.Items.AddRange({"first", "second"})
             log.clear_btn.PerformClick()
             Assert.Empty(log.list.Items)
-            TypeInto(log.list, ChrW(27))
+            TypeInto(log.list, ChrW(Keys.Escape))
             Assert.True(log.IsDisposed)
         End Using
     End Sub

@@ -32,7 +32,7 @@ Public Class LicenseMgrForm
         mycommand = ""
         Try
             'run hardwareid to get the HWID
-            mycommand = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "hardwareid.exe" & Chr(34) & " -q"
+            mycommand = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "hardwareid.exe" & ControlChars.Quote & " -q"
             ' Shell waits up to 10 seconds for the tool. The hardwareid.txt read below expects the
             ' run to have finished, but on timeout loading simply carries on.
             Shell(mycommand, AppWinStyle.MinimizedNoFocus, True, 10000)
@@ -95,7 +95,7 @@ Public Class LicenseMgrForm
                 ' installed file. The space and underscore steps below cut it to "ABCD" for the
                 ' check only.
                 update_filename = Strings.Left(Command(), myidx - 1)
-                update_filename = update_filename.Replace(Chr(34), "")
+                update_filename = update_filename.Replace(ControlChars.Quote, "")
                 ' Names passed with spaces encoded as "%20" are turned back into spaces.
                 update_filename = update_filename.Replace("%20", " ")
                 'strip off the path
@@ -134,7 +134,7 @@ Public Class LicenseMgrForm
                 End If
 
                 If (myidx > 0) Then
-                    myfilename = Command().Replace(Chr(34), "")
+                    myfilename = Command().Replace(ControlChars.Quote, "")
                     MsgBox(loadresstring(28) & vbNewLine & vbNewLine & "(" & loadresstring(29) & " " & myfilename & " " & loadresstring(30) & " " & updatepath & ")")
                     Try
                         'try rename any old renewal license files that may exist
@@ -183,16 +183,16 @@ Public Class LicenseMgrForm
             If (seperater = " ") Then
                 remaining = Trim(remaining)
             End If
-            If (Strings.Left(remaining, 1) = Chr(34)) Then
-                If (InStr(2, remaining, Chr(34)) = 0) Then
+            If (Strings.Left(remaining, 1) = ControlChars.Quote) Then
+                If (InStr(2, remaining, ControlChars.Quote) = 0) Then
                     arg(idx) = remaining
                     remaining = ""
                     idx = idx + 1
                 Else
-                    arg(idx) = Strings.Left(remaining, InStr(2, remaining, Chr(34)))
+                    arg(idx) = Strings.Left(remaining, InStr(2, remaining, ControlChars.Quote))
                     idx = idx + 1
-                    If (InStr(2, remaining, Chr(34)) < Len(remaining)) Then
-                        remaining = Mid(remaining, InStr(2, remaining, Chr(34)) + 1)
+                    If (InStr(2, remaining, ControlChars.Quote) < Len(remaining)) Then
+                        remaining = Mid(remaining, InStr(2, remaining, ControlChars.Quote) + 1)
                     Else
                         remaining = ""
                     End If
@@ -303,7 +303,7 @@ Public Class LicenseMgrForm
         Application.DoEvents()
 
         'run hardwareid to get the HWID
-        mycommand = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "hardwareid.exe" & Chr(34) & " -q"
+        mycommand = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "hardwareid.exe" & ControlChars.Quote & " -q"
         Shell(mycommand, AppWinStyle.MinimizedNoFocus, True, 10000)
 
         Exit Sub

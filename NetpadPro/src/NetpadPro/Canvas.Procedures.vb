@@ -289,7 +289,7 @@ Partial Public Class Canvas
         ElseIf sender Is LicenseManagerMenuItem Then
             ' The License Manager ends its own process and installs into its own folder, so it runs
             ' as its own program from this program's folder.
-            Shell(Chr(34) & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NNLicMan.exe") & Chr(34), AppWinStyle.NormalFocus)
+            Shell(ControlChars.Quote & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NNLicMan.exe") & ControlChars.Quote, AppWinStyle.NormalFocus)
         ElseIf exit_nicely() Then
             Me.Close()
         End If

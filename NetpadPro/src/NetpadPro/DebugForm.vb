@@ -1,6 +1,6 @@
 Namespace NetpadPro
 ''' <summary>
-''' Chr(27) is Escape; KeyPress sees typed characters, not key codes.
+''' KeyPress sees typed characters, not key codes.
 ''' </summary>
 Public Class DebugForm
     Private Sub clear_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clear_btn.Click
@@ -9,7 +9,7 @@ Public Class DebugForm
     End Sub
 
     Private Sub DebugForm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Chr(27) Then
+        If e.KeyChar = ChrW(Keys.Escape) Then
             'esc pressed
             Me.Close()
         End If
