@@ -1,8 +1,9 @@
 ''' <summary>
-''' Runs the License Manager as its own program in a child process: its jobs end the process with End,
-''' and Command() must hold only the program's own arguments. The child is this test assembly, whose
-''' Main runs NNLicMan's own entry point from a fresh program folder while a DialogAnswerer answers
-''' each dialog, and, once the window is up, runs the test body named in LICMAN_TEST_BODY on it.
+''' Runs the License Manager as its own program in a child process: installing a license and Exit
+''' end the process with End, and Command() must hold only the program's own arguments. The child
+''' is this test assembly, whose Main runs NNLicMan's own entry point from a fresh program folder
+''' while a DialogAnswerer answers each dialog, and, once the window is up, runs the test body named
+''' in LICMAN_TEST_BODY on it.
 ''' </summary>
 Public Module LicenseManagerHarness
     Public Class ChildRun

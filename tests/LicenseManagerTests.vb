@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The License Manager's jobs, each run as a user runs the program (see LicenseManagerHarness); the
+''' What the License Manager does, each run as a user runs the program (see LicenseManagerHarness); the
 ''' methods named ...Body run inside it.
 ''' </summary>
 Public Class LicenseManagerTests

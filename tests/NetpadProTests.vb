@@ -1,4 +1,4 @@
-''' <summary>The main program's jobs: Canvas, its menu and the dialogs it opens.</summary>
+''' <summary>The main program: Canvas, its menu and the dialogs it opens.</summary>
 Public Class NetpadProTests
     ''' <summary>Types a character into a control as the message loop hands it on (WM_CHAR).</summary>
     Private Shared Sub TypeInto(ByVal control As Control, ByVal key As Char)
