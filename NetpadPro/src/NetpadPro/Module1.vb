@@ -437,7 +437,7 @@ Public Module Module1
     Public called_from As String 'Name of the dialog that last closed through its OK button, e.g. "f1prefs".
     Public display_flag As Integer 'CheckState of the display option box: 0 unchecked, 1 checked, 2 indeterminate.
     Public Prefs_Changed As String 'Set to "True" when a preference is edited.
-    Public main As Object 'The program's main window (Canvas), reached late-bound by PreferencesForm.
+    Public main As Object 'Called late-bound by PreferencesForm's Cancel (Revert_to_previous_units); nothing assigns it.
 
     ''' <summary>
     ''' Unlike the rest of the module, these four fields are Private, so only code inside Module1
